@@ -124,7 +124,7 @@ Public Class Form3
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        Dim HWk As String = GenerateUser(25)
+        Dim HWk As String = GenerateRandomString(25)
         txtSerial.Text = String.Empty
 
         ' This inserts a dash after every fifth character. With 25 characters it yields five

@@ -62,12 +62,16 @@ Public Class frmMain
     End Sub
 
     Private Function GetLibraryPath() As String
+        Dim LibraryPath As String = GetInstallFolder() & "TreeksLicensingLibrary.dll"
+        Return LibraryPath
+    End Function
+
+    Private Function GetInstallFolder() As String
         Dim InstallDirectory As String = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
-        ' Guarantees exactly one separator before the file name whether or not the directory ends
+        ' Guarantees exactly one separator before a file name whether or not the directory ends
         ' in one.
         If InstallDirectory.EndsWith("\") = False Then InstallDirectory &= "\"
-        Dim LibraryPath As String = InstallDirectory & "TreeksLicensingLibrary.dll"
-        Return LibraryPath
+        Return InstallDirectory
     End Function
 
 #End Region
@@ -86,7 +90,7 @@ Public Class frmMain
         If r = Windows.Forms.DialogResult.Yes Then
             Dim fPass As New frmPassword
             If fPass.ShowDialog = DialogResult.OK Then
-                SK.SaveFile(sfd1.FileName, fPass.txtPassword.Text)
+                SK.SaveFile(sfd1.FileName, fPass.TextBox1.Text)
                 Me.lblKeyHash.Text = "Your Private Key Hash: " & SK.PrivateKeyHash
                 MsgBox("Private Key Saved.", MsgBoxStyle.Information)
             End If
@@ -115,10 +119,10 @@ Public Class frmMain
             Do
                 Dim fPass As New frmPassword
                 ' Loading needs the password only once, so the confirmation box is hidden.
-                fPass.txtConfirmPassword.Visible = False
+                fPass.TextBox2.Visible = False
                 If fPass.ShowDialog <> DialogResult.OK Then Return
                 Try
-                    SK.LoadFile(ofd1.FileName, fPass.txtPassword.Text)
+                    SK.LoadFile(ofd1.FileName, fPass.TextBox1.Text)
                     Me.lblKeyHash.Text = "Your Private Key Hash: " & SK.PrivateKeyHash
                     MsgBox("Private Key Loaded.", MsgBoxStyle.Information)
                     Return
@@ -330,7 +334,7 @@ Public Class frmMain
             Dim finaldll As String = windir & Hardcode.LibFilenameTemplate
             ' Without the overwrite flag, File.Copy throws when the target exists, and the catch
             ' reports it.
-            IO.File.Copy(GetLibraryFilePath(), final, Me.chkOverwriteFile.Checked)
+            IO.File.Copy(GetLibraryPath(), final, Me.chkOverwriteFile.Checked)
             IO.File.Copy(sysdll, finaldll, Me.chkOverwriteFile.Checked)
             MsgBox("Files copied.", MsgBoxStyle.Information)
         Catch ex As Exception
