@@ -68,7 +68,7 @@ Public Class frmMain
 
     Private Function GetInstallFolder() As String
         Dim InstallDirectory As String = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
-        ' Guarantees exactly one separator before a file name whether or not the directory ends
+        ' Guarantees exactly one separator before the file name whether or not the directory ends
         ' in one.
         If InstallDirectory.EndsWith("\") = False Then InstallDirectory &= "\"
         Return InstallDirectory
