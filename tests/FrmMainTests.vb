@@ -1,8 +1,8 @@
 Imports LibraryToolbox
 
 ''' <summary>
-''' frmMain as the program starts it: shown, so that its Load handler runs, with windir set as the
-''' start command sets it.
+''' frmMain as the program starts it: shown, so that its Load handler runs. windir is set first,
+''' since frmMain's constructor reads it.
 ''' </summary>
 Public Class FrmMainTests
 
