@@ -87,14 +87,14 @@ Public Class Form3
     End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' The previous key is replaced before the dialog opens, so cancelling still leaves the new
-        ' unsaved key in use.
-        signingKey = New LicenseSigningKey()
+        ' The new key replaces the one in use only once it is saved, so cancelling keeps the old one.
+        Dim newKey As LicenseSigningKey = New LicenseSigningKey()
 
         sfd1.Filter = "Xml Documents (*.xml)|*.xml"
         sfd1.FileName = String.Empty
         If sfd1.ShowDialog = DialogResult.OK Then
-            signingKey.SaveFile(sfd1.FileName)
+            newKey.SaveFile(sfd1.FileName)
+            signingKey = newKey
             MsgBox("Key Saved!", MsgBoxStyle.Information)
         End If
     End Sub

@@ -82,7 +82,8 @@ Public Class frmMain
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)> _
     Private Sub btnGeneratePrivateKey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        SK = New LicenseSigningKey
+        ' The new key replaces the one in use only once it is saved.
+        Dim NewSK As New LicenseSigningKey
         sfd1.Filter = "XML Files (*.xml)|*.xml"
         sfd1.FileName = String.Empty
         If sfd1.ShowDialog <> DialogResult.OK Then Return
@@ -90,12 +91,14 @@ Public Class frmMain
         If r = Windows.Forms.DialogResult.Yes Then
             Dim fPass As New frmPassword
             If fPass.ShowDialog = DialogResult.OK Then
-                SK.SaveFile(sfd1.FileName, fPass.TextBox1.Text)
+                NewSK.SaveFile(sfd1.FileName, fPass.TextBox1.Text)
+                SK = NewSK
                 Me.lblKeyHash.Text = "Your Private Key Hash: " & SK.PrivateKeyHash
                 MsgBox("Private Key Saved.", MsgBoxStyle.Information)
             End If
         Else
-            SK.SaveFile(sfd1.FileName, String.Empty)
+            NewSK.SaveFile(sfd1.FileName, String.Empty)
+            SK = NewSK
             Me.lblKeyHash.Text = "Your Private Key Hash: " & SK.PrivateKeyHash
             MsgBox("Private Key Saved. WARNING: Private Key UNPROTECTED.", MsgBoxStyle.Information)
         End If
@@ -356,17 +359,19 @@ Public Class frmMain
         Dim WindowsFolder As String = Environment.GetEnvironmentVariable(Hardcode.WindowsEnvironmentVariable)
         If WindowsFolder.EndsWith("\") = False Then WindowsFolder &= "\"
         Dim ActualFileName As String = "regsvr32.exe"
-        If Me.rbNET4.Checked = True Then ActualFileName = "regsvr64.exe"
+        If Me.rbNET4.Checked = True Then ActualFileName = "Microsoft.NET\Framework\v4.0.30319\RegAsm.exe"
         Dim retString As String = WindowsFolder & ActualFileName
         Return retString
     End Function
 
     Public Function GetRegArgs() As String
-        Dim WindowsFolder As String = Environment.GetEnvironmentVariable(Hardcode.WindowsEnvironmentVariable)
-        If WindowsFolder.EndsWith("\") = False Then WindowsFolder &= "\"
+        ' The library that btnCopyTLL copied to the system folder, quoted so that its path reaches
+        ' the tool as one argument.
+        Dim SystemFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.System)
+        If SystemFolder.EndsWith("\") = False Then SystemFolder &= "\"
         ' /s suppresses the registration tool's own message boxes; its text is read from the
-        ' redirected streams instead.
-        Dim FinalString As String = "/s " & WindowsFolder & Hardcode.LibFilenameTemplate
+        ' redirected streams, and its exit code tells the result where it prints nothing.
+        Dim FinalString As String = "/s """ & SystemFolder & "TreeksLicensingLibrary.dll"""
         Return FinalString
     End Function
 
@@ -395,15 +400,22 @@ Public Class frmMain
         psi.CreateNoWindow = True
 
         p.StartInfo = psi
-        p.Start()
+        Try
+            p.Start()
+        Catch ex As Exception
+            MsgBox("Error while registering. " & ex.Message, MsgBoxStyle.Exclamation)
+            Return
+        End Try
 
         Dim output As String = p.StandardOutput.ReadToEnd
         Dim errors As String = p.StandardError.ReadToEnd
+        p.WaitForExit()
 
         Dim FinalString As String = output
-        ' Error output is shown only when standard output is empty.
+        ' Error output is shown only when standard output is empty, and the exit code when both are.
         If FinalString = String.Empty Then FinalString = errors
-        MsgBox(FinalString, MsgBoxStyle.Information)
+        If FinalString = String.Empty Then FinalString = If(p.ExitCode = 0, "Registration succeeded.", "Registration failed. Exit code: " & p.ExitCode)
+        MsgBox(FinalString, If(p.ExitCode = 0, MsgBoxStyle.Information, MsgBoxStyle.Exclamation))
 
     End Sub
 
