@@ -1,7 +1,7 @@
 ' Stand-in for regsvr32.exe and .NET 4.0's RegAsm.exe, the Windows registration tools that the
 ' toolbox's Register COM tab runs and that this machine lacks. It registers nothing: it takes the
-' switches and the file, and says whether that file is there to be registered. With /s, like the
-' real tools, it prints nothing, and only its exit code tells.
+' switches and the file, and says whether that file is there to be registered. With /s, like
+' regsvr32, it prints nothing, and only its exit code tells.
 Module Program
 
     Function Main(ByVal args As String()) As Integer
