@@ -91,7 +91,7 @@ Public Class frmMain
         If r = Windows.Forms.DialogResult.Yes Then
             Dim fPass As New frmPassword
             If fPass.ShowDialog = DialogResult.OK Then
-                NewSK.SaveFile(sfd1.FileName, fPass.TextBox1.Text)
+                NewSK.SaveFile(sfd1.FileName, fPass.txtPassword.Text)
                 SK = NewSK
                 Me.lblKeyHash.Text = "Your Private Key Hash: " & SK.PrivateKeyHash
                 MsgBox("Private Key Saved.", MsgBoxStyle.Information)
@@ -122,10 +122,10 @@ Public Class frmMain
             Do
                 Dim fPass As New frmPassword
                 ' Loading needs the password only once, so the confirmation box is hidden.
-                fPass.TextBox2.Visible = False
+                fPass.txtConfirmPassword.Visible = False
                 If fPass.ShowDialog <> DialogResult.OK Then Return
                 Try
-                    SK.LoadFile(ofd1.FileName, fPass.TextBox1.Text)
+                    SK.LoadFile(ofd1.FileName, fPass.txtPassword.Text)
                     Me.lblKeyHash.Text = "Your Private Key Hash: " & SK.PrivateKeyHash
                     MsgBox("Private Key Loaded.", MsgBoxStyle.Information)
                     Return
