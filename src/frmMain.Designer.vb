@@ -60,7 +60,7 @@ Partial Class frmMain
         Me.Label5 = New System.Windows.Forms.Label
         Me.txtOwner = New System.Windows.Forms.TextBox
         Me.TabPage3 = New System.Windows.Forms.TabPage
-        Me.lblReport = New System.Windows.Forms.Label
+        Me.lblUseCurrentKey = New System.Windows.Forms.Label
         Me.Label19 = New System.Windows.Forms.Label
         Me.Button10 = New System.Windows.Forms.Button
         Me.Label14 = New System.Windows.Forms.Label
@@ -483,7 +483,7 @@ Partial Class frmMain
         '
         'TabPage3
         '
-        Me.TabPage3.Controls.Add(Me.lblReport)
+        Me.TabPage3.Controls.Add(Me.lblUseCurrentKey)
         Me.TabPage3.Controls.Add(Me.Label19)
         Me.TabPage3.Controls.Add(Me.Button10)
         Me.TabPage3.Controls.Add(Me.Label14)
@@ -499,18 +499,18 @@ Partial Class frmMain
         Me.TabPage3.Text = "Verify Licensing System"
         Me.TabPage3.UseVisualStyleBackColor = True
         '
-        'lblReport
+        'lblUseCurrentKey
         '
-        Me.lblReport.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.lblReport.AutoSize = True
-        Me.lblReport.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.lblReport.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.lblReport.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.lblReport.Location = New System.Drawing.Point(480, 126)
-        Me.lblReport.Name = "lblReport"
-        Me.lblReport.Size = New System.Drawing.Size(119, 15)
-        Me.lblReport.TabIndex = 31
-        Me.lblReport.Text = "Use Current Key"
+        Me.lblUseCurrentKey.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.lblUseCurrentKey.AutoSize = True
+        Me.lblUseCurrentKey.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.lblUseCurrentKey.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lblUseCurrentKey.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblUseCurrentKey.Location = New System.Drawing.Point(480, 126)
+        Me.lblUseCurrentKey.Name = "lblUseCurrentKey"
+        Me.lblUseCurrentKey.Size = New System.Drawing.Size(119, 15)
+        Me.lblUseCurrentKey.TabIndex = 31
+        Me.lblUseCurrentKey.Text = "Use Current Key"
         '
         'Label19
         '
@@ -1112,7 +1112,7 @@ Partial Class frmMain
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents lblKeyHash As System.Windows.Forms.Label
-    Friend WithEvents lblReport As System.Windows.Forms.Label
+    Friend WithEvents lblUseCurrentKey As System.Windows.Forms.Label
     Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
     Friend WithEvents Label28 As System.Windows.Forms.Label
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox

@@ -214,7 +214,7 @@ Public Class frmMain
 
     End Sub
 
-    Private Sub lblUseCurrentKey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblReport.Click
+    Private Sub lblUseCurrentKey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblUseCurrentKey.Click
         ' Lets a license signed in this session be verified against the matching public key
         ' without copying it by hand.
         txtPublicKey.Text = SK.PublicKeyXML
