@@ -22,7 +22,7 @@ Public Class Form3
         ' LoadDeveloperLicense must run before LoadVersionData, which validates the LicenseXML set
         ' here.
         LoadDeveloperLicense()
-        LoadPublicKey()
+        LoadIntegrityInfo()
         LoadVersionData()
     End Sub
 
@@ -57,11 +57,9 @@ Public Class Form3
     ''' This hashes RegAsm.exe beside the executing assembly and compares it as text with
     ''' txtValidHash. Any difference in case or spacing counts as a mismatch.
     ''' </summary>
-    Private Sub LoadPublicKey()
+    Private Sub LoadIntegrityInfo()
         Dim hasher As TreeksLicensingLibrary.SHA1 = New TreeksLicensingLibrary.SHA1
-        Dim raf As String = GetRegAsmFolder()
-
-        Me.txtActualHash.Text = hasher.hashOfFile(raf)
+        Me.txtActualHash.Text = hasher.hashOfFile(GetRegAsmPath())
 
         If txtActualHash.Text = txtValidHash.Text Then
             lblIntegrityCheck.Text = "Licensing Validated!"
@@ -72,7 +70,7 @@ Public Class Form3
         End If
     End Sub
 
-    Private Function GetRegAsmFolder() As String
+    Private Function GetRegAsmPath() As String
 
         Dim regasmFolder As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
 
@@ -81,9 +79,7 @@ Public Class Form3
         If regasmFolder.EndsWith("\") = False Then
             regasmFolder &= "\"
         End If
-        Dim fn As String = regasmFolder & "RegAsm.exe"
-        Dim raf As String = fn
-        Return raf
+        Return regasmFolder & "RegAsm.exe"
     End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -124,16 +120,16 @@ Public Class Form3
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        Dim HWk As String = GenerateRandomString(25)
+        Dim serialChars As String = GenerateRandomString(25)
         txtSerial.Text = String.Empty
 
         ' This inserts a dash after every fifth character. With 25 characters it yields five
         ' groups of five and a trailing dash, 29 characters before the trim below.
-        For i As Integer = 0 To HWk.Length - 1
+        For i As Integer = 0 To serialChars.Length - 1
             If (i + 1) Mod 5 = 0 Then
-                txtSerial.Text &= HWk(i) & "-"
+                txtSerial.Text &= serialChars(i) & "-"
             Else
-                txtSerial.Text &= HWk(i)
+                txtSerial.Text &= serialChars(i)
             End If
         Next
 
@@ -154,12 +150,12 @@ Public Class Form3
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         ' Bad key text, a blank or unreadable path and parse errors all end up in the catch below.
         Try
-            Dim lc As LicenseVerification = New LicenseVerification(Me.txtPublicKey.Text)
+            Dim lv As LicenseVerification = New LicenseVerification(Me.txtPublicKey.Text)
             Dim licenseXml As String = My.Computer.FileSystem.ReadAllText(txtVerPath.Text)
 
             Dim msg As String = String.Empty
 
-            If lc.VerifyLicenseXML(licenseXml, msg, Nothing) Then
+            If lv.VerifyLicenseXML(licenseXml, msg, Nothing) Then
                 MsgBox("Congrats, license is legit!" & vbCrLf & vbCrLf & "This line was added by you in the BasicExample." & vbCrLf & "(hint - you can deserialze the Xml using License.DeserializeLicense and do what you want with the license info)", MsgBoxStyle.Information)
             Else
                 MsgBox("Security alert!" & vbCrLf & vbCrLf & "Reason: " & msg, MsgBoxStyle.Exclamation)
@@ -211,7 +207,7 @@ Public Class Form3
         End If
     End Sub
 
-    Private Sub btnSaveDevelopeerLicenseToRegistry(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+    Private Sub btnSaveDeveloperLicenseToRegistry(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         SaveDeveloperLicense()
     End Sub
 

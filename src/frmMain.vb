@@ -158,16 +158,16 @@ Public Class frmMain
     End Sub
 
     Private Sub btnGenerateSerial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        Dim sOne As String = GenerateRandomString(25)
+        Dim serialChars As String = GenerateRandomString(25)
         txtSerial.Text = String.Empty
-        For i As Integer = 0 To sOne.Length - 1
+        For i As Integer = 0 To serialChars.Length - 1
             ' Groups the 25 random characters into five blocks of five, e.g.
             ' "ABCDE-FGHIJ-KLMNO-PQRST-UVWXY" (29 characters).
             Select Case (i + 1) Mod 5
                 Case 0
-                    txtSerial.Text &= sOne(i) & "-"
+                    txtSerial.Text &= serialChars(i) & "-"
                 Case Else
-                    txtSerial.Text &= sOne(i)
+                    txtSerial.Text &= serialChars(i)
             End Select
         Next
         ' The 25th character also gets a dash appended, so the trailing one is trimmed here.
@@ -330,11 +330,11 @@ Public Class frmMain
 
     Private Sub btnCopyTLL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyTLL.Click
         Try
-            Dim windir As String = Environment.GetFolderPath(Environment.SpecialFolder.System)
-            If windir.EndsWith("\") = False Then windir &= "\"
-            Dim final As String = windir & "TreeksLicensingLibrary.dll"
+            Dim SystemFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.System)
+            If SystemFolder.EndsWith("\") = False Then SystemFolder &= "\"
+            Dim final As String = SystemFolder & "TreeksLicensingLibrary.dll"
             Dim sysdll As String = GetInstallFolder() & Hardcode.LibFilenameTemplate
-            Dim finaldll As String = windir & Hardcode.LibFilenameTemplate
+            Dim finaldll As String = SystemFolder & Hardcode.LibFilenameTemplate
             ' Without the overwrite flag, File.Copy throws when the target exists, and the catch
             ' reports it.
             IO.File.Copy(GetLibraryPath(), final, Me.chkOverwriteFile.Checked)
