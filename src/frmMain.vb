@@ -62,8 +62,7 @@ Public Class frmMain
     End Sub
 
     Private Function GetLibraryPath() As String
-        Dim LibraryPath As String = GetInstallFolder() & "TreeksLicensingLibrary.dll"
-        Return LibraryPath
+        Return GetInstallFolder() & "TreeksLicensingLibrary.dll"
     End Function
 
     Private Function GetInstallFolder() As String
@@ -345,14 +344,10 @@ Public Class frmMain
         End Try
     End Sub
 
-    Public Function GenerateCOMREGStartString()
-        Dim regexe As String = GetRegEXE()
-        Dim args As String = GetRegArgs()
-
+    Public Function GenerateCOMREGStartString() As String
         ' The preview in txtCOMProcess uses the same two helpers as btnRegisterCOM, so it shows
         ' the exact command that will run.
-        Dim FinalString As String = regexe & " " & args
-        Return FinalString
+        Return GetRegEXE() & " " & GetRegArgs()
     End Function
 
     Public Function GetRegEXE() As String
@@ -360,8 +355,7 @@ Public Class frmMain
         If WindowsFolder.EndsWith("\") = False Then WindowsFolder &= "\"
         Dim ActualFileName As String = "regsvr32.exe"
         If Me.rbNET4.Checked = True Then ActualFileName = "Microsoft.NET\Framework\v4.0.30319\RegAsm.exe"
-        Dim retString As String = WindowsFolder & ActualFileName
-        Return retString
+        Return WindowsFolder & ActualFileName
     End Function
 
     Public Function GetRegArgs() As String
@@ -371,8 +365,7 @@ Public Class frmMain
         If SystemFolder.EndsWith("\") = False Then SystemFolder &= "\"
         ' /s suppresses the registration tool's own message boxes; its text is read from the
         ' redirected streams, and its exit code tells the result where it prints nothing.
-        Dim FinalString As String = "/s """ & SystemFolder & "TreeksLicensingLibrary.dll"""
-        Return FinalString
+        Return "/s """ & SystemFolder & "TreeksLicensingLibrary.dll"""
     End Function
 
     Private Sub rbNET4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbNET4.CheckedChanged
