@@ -329,8 +329,7 @@ Public Class frmMain
 
     Private Sub btnCopyTLL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyTLL.Click
         Try
-            Dim SystemFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.System)
-            If SystemFolder.EndsWith("\") = False Then SystemFolder &= "\"
+            Dim SystemFolder As String = GetSystemFolder()
             Dim final As String = SystemFolder & "TreeksLicensingLibrary.dll"
             Dim sysdll As String = GetInstallFolder() & Hardcode.LibFilenameTemplate
             Dim finaldll As String = SystemFolder & Hardcode.LibFilenameTemplate
@@ -361,11 +360,16 @@ Public Class frmMain
     Public Function GetRegArgs() As String
         ' The library that btnCopyTLL copied to the system folder, quoted so that its path reaches
         ' the tool as one argument.
-        Dim SystemFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.System)
-        If SystemFolder.EndsWith("\") = False Then SystemFolder &= "\"
         ' /s suppresses the registration tool's own message boxes; its text is read from the
         ' redirected streams, and its exit code tells the result where it prints nothing.
-        Return "/s """ & SystemFolder & "TreeksLicensingLibrary.dll"""
+        Return "/s """ & GetSystemFolder() & "TreeksLicensingLibrary.dll"""
+    End Function
+
+    ''' <summary>Where btnCopyTLL copies the library and GetRegArgs registers it.</summary>
+    Private Function GetSystemFolder() As String
+        Dim SystemFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.System)
+        If SystemFolder.EndsWith("\") = False Then SystemFolder &= "\"
+        Return SystemFolder
     End Function
 
     Private Sub rbNET4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbNET4.CheckedChanged
